@@ -20,4 +20,11 @@ Public Class DataHelper
         End Using
         Return table
     End Function
+
+    Public Shared Function Execute(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
+        Using command As NpgsqlCommand = NewCommand(sql, values), connection As NpgsqlConnection = command.Connection
+            connection.Open()
+            Return command.ExecuteNonQuery()
+        End Using
+    End Function
 End Class

@@ -14,4 +14,37 @@ Public Class StoretoStoreIssueMarkingTests
         Assert.InRange(first, 0, second - 1)
         Assert.DoesNotContain(listed, Function(row) row.Contains(marked))
     End Sub
+
+    <Fact>
+    Public Sub SaveMarksTheSelectedIssueReceived()
+        Dim selected As String = AddIssue(#2001-04-01#, "Main Store", False, "Saline", 5)
+        Dim other As String = AddIssue(#2001-04-01#, "Main Store", False, "Gauze", 1)
+
+        Dim answer As String = PostBack(GetPage("StoretoStoreIssueMarking.aspx"), "BtnSave", "BtnSave", " Save ", "hidIssueNo", selected)
+
+        Assert.True(CBool(Sql("SELECT SIC_RECEIVED AND SIC_RECEIVEDON IS NOT NULL FROM STORE_ISSUE_CHALLAN WHERE SIC_ISSUENO = @p0", selected)))
+        Assert.Contains("ShowMessage('Issue marked as received.');", answer)
+        Assert.DoesNotContain(selected, answer)
+        Assert.Contains(other, answer)
+    End Sub
+
+    <Fact>
+    Public Sub SaveWithoutSelectionMarksNothing()
+        Dim unmarked As String = AddIssue(#2001-05-01#, "Main Store", False, "Saline", 5)
+
+        Dim answer As String = PostBack(GetPage("StoretoStoreIssueMarking.aspx"), "BtnSave", "BtnSave", " Save ", "hidIssueNo", "")
+
+        Assert.Contains("ShowMessage('No issue was marked", answer)
+        Assert.False(CBool(Sql("SELECT SIC_RECEIVED FROM STORE_ISSUE_CHALLAN WHERE SIC_ISSUENO = @p0", unmarked)))
+        Assert.Contains(unmarked, answer)
+    End Sub
+
+    <Fact>
+    Public Sub ReloadShowsIssuesAddedSinceTheListWasOpened()
+        Dim page As String = GetPage("StoretoStoreIssueMarking.aspx")
+        Dim added As String = AddIssue(#2001-06-01#, "Main Store", False, "Saline", 5)
+
+        Assert.DoesNotContain(added, page)
+        Assert.Contains(added, PostBack(page, "btnReloadRepeter", "__EVENTTARGET", "btnReloadRepeter"))
+    End Sub
 End Class
