@@ -47,4 +47,18 @@ Public Class StoretoStoreIssueMarkingTests
         Assert.DoesNotContain(added, page)
         Assert.Contains(added, PostBack(page, "btnReloadRepeter", "__EVENTTARGET", "btnReloadRepeter"))
     End Sub
+
+    <Fact>
+    Public Sub DetailsListTheItemLinesOfTheClickedIssue()
+        Dim issueNo As String = AddIssue(#2001-07-01#, "Main Store", False, "Saline", 5, "Paracetamol", 10)
+        Dim empty As String = AddIssue(#2001-07-01#, "Main Store", False)
+        Dim page As String = GetPage("StoretoStoreIssueMarking.aspx")
+
+        Assert.Contains(Rows(page), Function(row) row.Contains(" " & issueNo & " "))
+        Assert.Contains("'StoretoStoreIssueDetails.aspx?IssueNo=' + encodeURIComponent(issueNo)", page)
+        Dim details As String = GetPage("StoretoStoreIssueDetails.aspx?IssueNo=" & issueNo)
+        Assert.Contains("<td>Saline</td><td>5.00</td>", details)
+        Assert.Contains("<td>Paracetamol</td><td>10.00</td>", details)
+        Assert.DoesNotContain("<td>", GetPage("StoretoStoreIssueDetails.aspx?IssueNo=" & empty))
+    End Sub
 End Class
