@@ -1,8 +1,3 @@
-Imports System.Collections.Specialized
-Imports System.Net
-Imports System.Text.RegularExpressions
-Imports Npgsql
-
 ' Drives the running site over HTTP and sets up rows in its database.
 Module Site
     Public ReadOnly BaseUrl As String = "http://127.0.0.1:" & If(Environment.GetEnvironmentVariable("PORT"), "8080") & "/PharmacyStore/"

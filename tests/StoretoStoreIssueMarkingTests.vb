@@ -1,5 +1,3 @@
-Imports Xunit
-
 Public Class StoretoStoreIssueMarkingTests
     <Fact>
     Public Sub ListShowsUnmarkedIssuesOldestFirst()
