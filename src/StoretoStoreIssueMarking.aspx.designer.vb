@@ -175,7 +175,7 @@ Namespace ASP
         Public Sub __DataBind__control14(ByVal sender As Object, ByVal e As EventArgs)
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             Dim container As RepeaterItem = CType(literal.BindingContainer, RepeaterItem)
-            literal.SetDataBoundString(0, Convert.ToString(New GenFunction().GetDateString(CDate(container.DataItem("SID_DATE")), "dd/MM/yyyy"), CultureInfo.CurrentCulture))
+            literal.SetDataBoundString(0, New GenFunction().GetDateString(CDate(container.DataItem("SID_DATE")), "dd/MM/yyyy"))
             literal.SetDataBoundString(1, Convert.ToString(container.DataItem("SIC_ISSUEDBY"), CultureInfo.CurrentCulture))
             literal.SetDataBoundString(2, Convert.ToString(container.DataItem("SIC_RECVDBY"), CultureInfo.CurrentCulture))
         End Sub
