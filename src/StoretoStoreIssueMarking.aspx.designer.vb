@@ -37,8 +37,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control3() As HtmlTitle
-            Dim title As New HtmlTitle()
-            Return title
+            Return New HtmlTitle()
         End Function
 
         <DebuggerNonUserCode()>
@@ -80,19 +79,13 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control2() As HtmlHead
             Dim head As New HtmlHead("head")
-            Dim title As HtmlTitle = __BuildControl__control3()
-            Dim link1, link2, link3, link4 As HtmlLink
             Dim parser As IParserAccessor = head
-            parser.AddParsedSubObject(title)
-            link1 = __BuildControl__control4()
-            parser.AddParsedSubObject(link1)
-            link2 = __BuildControl__control5()
-            parser.AddParsedSubObject(link2)
-            link3 = __BuildControl__control6()
-            parser.AddParsedSubObject(link3)
+            parser.AddParsedSubObject(__BuildControl__control3())
+            parser.AddParsedSubObject(__BuildControl__control4())
+            parser.AddParsedSubObject(__BuildControl__control5())
+            parser.AddParsedSubObject(__BuildControl__control6())
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 349, True))
-            link4 = __BuildControl__control7()
-            parser.AddParsedSubObject(link4)
+            parser.AddParsedSubObject(__BuildControl__control7())
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(349, 4372, True))
             Return head
         End Function
@@ -182,15 +175,10 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control11(ByVal ctrl As Control)
-            Dim rowStart As DataBoundLiteralControl = __BuildControl__control12()
-            Dim hidden As HtmlInputHidden
-            Dim rowEnd As DataBoundLiteralControl
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(rowStart)
-            hidden = __BuildControl__control13()
-            parser.AddParsedSubObject(hidden)
-            rowEnd = __BuildControl__control14()
-            parser.AddParsedSubObject(rowEnd)
+            parser.AddParsedSubObject(__BuildControl__control12())
+            parser.AddParsedSubObject(__BuildControl__control13())
+            parser.AddParsedSubObject(__BuildControl__control14())
         End Sub
 
         <DebuggerNonUserCode()>
